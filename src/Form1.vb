@@ -14,8 +14,6 @@ Public Class Form1
             ' shows.
             stLabel.Text = Openfd.FileName.ToString()
             txtArchivo.Text = strTexto
-
-            My.Computer.FileSystem.WriteAllText(stLabel.Text, txtArchivo.Text, False)
         End If
     End Sub
 
@@ -42,11 +40,11 @@ Public Class Form1
         Dim PosActual As Long = 1
         Dim tamanioCadena As Long = Len(textoABuscar)
 
-        Dim strAhora As String = Trim(txtArchivo.Text)
+        Dim strAhora As String = txtArchivo.Text
 
         ' The loop does not stop on a match, so the last occurrence stays selected.
         For PosActual = 1 To txtArchivo.TextLength
-            If Mid$(strAhora, PosActual, tamanioCadena) = Trim(textoABuscar) Then
+            If Mid$(strAhora, PosActual, tamanioCadena) = textoABuscar Then
                 ' Mid$ counts from 1 and SelectionStart from 0, so a match at position 1 selects
                 ' from 0.
                 txtArchivo.SelectionStart = PosActual - 1
