@@ -46,19 +46,20 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Abrir_MuestraElArchivoSinCambiarloYCancelarNoTocaNada()
-        Dim ruta As String = NuevoArchivo("hola mundo" & vbLf & "uno dos uno" & vbLf)
+        Dim contenido As String = "hola mundo" & vbLf & "uno dos uno" & vbLf
+        Dim ruta As String = NuevoArchivo(contenido)
         Dim antes As Byte() = File.ReadAllBytes(ruta)
         Using ventana As New Form1
             ventana.Show()
             Responder(ruta)
             ventana.subMenuAbrir.PerformClick()
-            Assert.Equal("hola mundo" & vbLf & "uno dos uno" & vbLf, ventana.txtArchivo.Text)
+            Assert.Equal(contenido, ventana.txtArchivo.Text)
             Assert.Equal(ruta, ventana.stLabel.Text)
             Assert.Equal(antes, File.ReadAllBytes(ruta))
 
             Responder(Nothing)
             ventana.subMenuAbrir.PerformClick()
-            Assert.Equal("hola mundo" & vbLf & "uno dos uno" & vbLf, ventana.txtArchivo.Text)
+            Assert.Equal(contenido, ventana.txtArchivo.Text)
         End Using
     End Sub
 
