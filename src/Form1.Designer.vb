@@ -77,7 +77,6 @@ Partial Class Form1
         '
         Me.menuArchivo.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.subMenuAbrir, Me.subMenuGuardar, Me.subMenuCerrar, Me.ToolStripSeparator1, Me.subMenuSalir})
         Me.menuArchivo.Name = "menuArchivo"
-        Me.menuArchivo.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
         Me.menuArchivo.Size = New System.Drawing.Size(60, 20)
         Me.menuArchivo.Text = "Archivo"
         '

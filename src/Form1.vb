@@ -10,8 +10,8 @@ Public Class Form1
         If Openfd.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso Openfd.FileName <> "" Then
             strTexto = My.Computer.FileSystem.ReadAllText(Openfd.FileName, System.Text.Encoding.Default)
 
-            ' The status label doubles as the current file path; Guardar writes to whatever it
-            ' shows.
+            ' The status label doubles as the current file path; Guardar writes to it while a
+            ' file is open.
             stLabel.Text = Openfd.FileName.ToString()
             txtArchivo.Text = strTexto
         End If
@@ -24,6 +24,10 @@ Public Class Form1
     End Sub
 
     Private Sub subMenuGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles subMenuGuardar.Click
+        ' "Listo." means no file is open: there is nowhere to write.
+        If stLabel.Text = "Listo." Then
+            Exit Sub
+        End If
 
         My.Computer.FileSystem.WriteAllText(stLabel.Text, txtArchivo.Text, False)
     End Sub

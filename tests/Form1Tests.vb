@@ -68,6 +68,9 @@ Public Class Form1Tests
         Dim ruta As String = NuevoArchivo("viejo")
         Using ventana As New Form1
             ventana.Show()
+            ventana.txtArchivo.Text = "sin archivo"
+            ventana.subMenuGuardar.PerformClick() ' no file is open yet: nothing is written
+            Assert.False(File.Exists("Listo."))
             Responder(ruta)
             ventana.subMenuAbrir.PerformClick()
             ventana.txtArchivo.Text = "nuevo texto"
