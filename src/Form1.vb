@@ -12,7 +12,7 @@ Public Class Form1
 
             ' The status label doubles as the current file path; Guardar writes to it while a
             ' file is open.
-            stLabel.Text = Openfd.FileName.ToString()
+            stLabel.Text = Openfd.FileName
             txtArchivo.Text = strTexto
         End If
     End Sub
